@@ -38,34 +38,34 @@ Public Class frmController
 
         ' Each icon is loaded from disk relative to the application base directory. Image.FromFile
         ' throws if the file is missing.
-        tsb = New ToolStripButton(Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "Images\Icons\16\application_add.png"))
+        tsb = New ToolStripButton(Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "Images/Icons/16/application_add.png"))
         tsb.Name = "createapp"
         tsb.ToolTipText = "Create Application"
         Me.tsApps.Items.Add(tsb)
 
-        tsb = New ToolStripButton(Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "Images\Icons\16\application_edit.png"))
+        tsb = New ToolStripButton(Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "Images/Icons/16/application_edit.png"))
         tsb.Name = "editapp"
         tsb.ToolTipText = "Edit Application"
         Me.tsApps.Items.Add(tsb)
 
-        tsb = New ToolStripButton(Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "Images\Icons\16\application_delete.png"))
+        tsb = New ToolStripButton(Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "Images/Icons/16/application_delete.png"))
         tsb.Name = "removeapp"
         tsb.ToolTipText = "Remove Application"
         Me.tsApps.Items.Add(tsb)
 
         Me.tsApps.Items.Add(New ToolStripSeparator)
 
-        tsb = New ToolStripButton(Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "Images\Icons\16\application_form_add.png"))
+        tsb = New ToolStripButton(Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "Images/Icons/16/application_form_add.png"))
         tsb.Name = "createinstance"
         tsb.ToolTipText = "Create Instance"
         Me.tsApps.Items.Add(tsb)
 
-        tsb = New ToolStripButton(Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "Images\Icons\16\application_form_edit.png"))
+        tsb = New ToolStripButton(Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "Images/Icons/16/application_form_edit.png"))
         tsb.Name = "editinstance"
         tsb.ToolTipText = "Edit Instance"
         Me.tsApps.Items.Add(tsb)
 
-        tsb = New ToolStripButton(Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "Images\Icons\16\application_form_delete.png"))
+        tsb = New ToolStripButton(Image.FromFile(AppDomain.CurrentDomain.BaseDirectory & "Images/Icons/16/application_form_delete.png"))
         tsb.Name = "removeinstance"
         tsb.ToolTipText = "Remove Instance"
         Me.tsApps.Items.Add(tsb)
