@@ -275,7 +275,7 @@ Public Class frmController
     Private Sub cbLVAppsAutoStart_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cbLVAppsAutoStart.KeyPress
         Select Case e.KeyChar
             Case Chr(Keys.Escape)
-                Me.cbLVAppsAutoStart.Text = lvItem.Text
+                Me.cbLVAppsAutoStart.Text = lvItem.SubItems(Me.lvSubItem).Text
                 Me.cbLVAppsAutoStart.Visible = False
             Case Chr(Keys.Enter)
                 'Chr(Keys.Enter) will dismiss the Combobox.
@@ -286,13 +286,8 @@ Public Class frmController
     End Sub
 
     Private Sub cbLVAppsAutoStart_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbLVAppsAutoStart.Leave
-        ' Subitem 0 is the item's own Text, so indexes below 1 write there.
-        If Me.lvSubItem < 1 Then
-            Me.lvItem.Text = Me.cbLVAppsAutoStart.Text
-        Else
-            Me.lvItem.SubItems.Item(Me.lvSubItem).Text = Me.cbLVAppsAutoStart.Text
-        End If
-        Me.cbLVAppsAutoStart.Visible = False
+        ' The shown word is mapped back to the stored number, as a choice from the list is.
+        cbLVAppsAutoStart_SelectedValueChanged(sender, e)
 
     End Sub
 
@@ -316,7 +311,7 @@ Public Class frmController
         Me.cbLVAppsAutoStart.Visible = False
         Exit Sub
 err:
-        Me.lvItem.Text = "0"
+        Me.lvItem.SubItems.Item(Me.lvSubItem).Text = "0"
         Me.cbLVAppsAutoStart.Visible = False
     End Sub
 

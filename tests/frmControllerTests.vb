@@ -115,9 +115,18 @@ Public Class frmControllerTests
         cb.SelectedItem = "Single"
         Assert.Equal("1", cell.Text)
         Assert.False(cb.Visible)
+        ' Leave follows the hidden combo and keeps the number, not the shown word.
+        Raise(cb, "OnLeave", EventArgs.Empty)
+        Assert.Equal("1", cell.Text)
         ClickCell(0, 2)
         PressEnter(cb)
         Assert.False(cb.Visible)
+        ' Escape cancels: the cell keeps its value.
+        ClickCell(0, 2)
+        Raise(cb, "OnKeyPress", New KeyPressEventArgs(ChrW(Keys.Escape)))
+        Assert.False(cb.Visible)
+        Raise(cb, "OnLeave", EventArgs.Empty)
+        Assert.Equal("1", cell.Text)
     End Sub
 
     <Fact>
@@ -179,5 +188,12 @@ Public Class frmControllerTests
         Assert.Equal("01", cb.Text)
         Raise(cb, "OnSelectedValueChanged", EventArgs.Empty)
         Assert.Equal("1", cell.Text)
+        ' A word that is no number resets the cell to 0 and leaves the name alone.
+        Dim name As String = frm.lvApps.Items(0).Text
+        ClickCell(0, 2)
+        cb.Text = "abc"
+        Raise(cb, "OnLeave", EventArgs.Empty)
+        Assert.Equal("0", cell.Text)
+        Assert.Equal(name, frm.lvApps.Items(0).Text)
     End Sub
 End Class
