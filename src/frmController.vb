@@ -143,10 +143,9 @@ Public Class frmController
             ClickedItem = lvItem.Bounds
             'This is the bounds of the Item and in Details view contains
             'the bounds of subitem[0]. The X property is therefore the left of
-            'the item. Adding the width of subsequent columns iterates
-            'through the subitems to find the bounds of the one clicked.
-            'Set X to zero - indicating the left of the first subitem
-            ClickedItem.X = 0
+            'the item, moved left when the list is scrolled horizontally. Adding
+            'the width of subsequent columns iterates through the subitems to
+            'find the bounds of the one clicked.
             'If no subitem was found, use the Width of the ListView.
             If iSubItem < 0 Then
                 ' With no subitem hit, the editor spans the whole ListView width.
@@ -157,7 +156,7 @@ Public Class frmController
                 iCol = 1
 
                 ' With the widths set in lvApps_Resize and a description column 212 wide, subitem
-                ' 2 gets X = 93 + 212 = 305 and width 62 before the offsets below.
+                ' 2 gets X = item left + 93 + 212 and width 62 before the offsets below.
                 Do
 
                     'If the loop has reached the subitem clicked, then it has
@@ -170,7 +169,7 @@ Public Class frmController
                 Loop While iCol <= iSubItem
                 iCol -= 1
             Else
-                ' Subitem 0 is the item text and starts at X = 0, so only its width is needed.
+                ' Subitem 0 is the item text and starts at the item's left, so only its width is needed.
                 ClickedItem.Width = lv.Columns(iCol).Width
             End If
 
@@ -318,10 +317,11 @@ err:
     Private Sub txtLVApps_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLVApps.KeyPress
         Select Case e.KeyChar
             Case Chr(Keys.Escape)
+                ' The text box takes back the cell's text, so Leave writes nothing new.
                 If Me.lvSubItem < 1 Then
-                    Me.lvItem.Text = Me.txtLVApps.Text
+                    Me.txtLVApps.Text = Me.lvItem.Text
                 Else
-                    Me.lvItem.SubItems.Item(Me.lvSubItem).Text = Me.txtLVApps.Text
+                    Me.txtLVApps.Text = Me.lvItem.SubItems.Item(Me.lvSubItem).Text
                 End If
                 Me.txtLVApps.Visible = False
             Case Chr(Keys.Enter)
