@@ -100,8 +100,7 @@ Public Class frmController
         If lvI Is Nothing Then
             iSubItem = -1
         Else
-            Dim rct As Drawing.Rectangle = lvI.Bounds
-            Dim lnrFirstColLeft As Int32 = rct.Left
+            Dim lnrFirstColLeft As Int32 = lvI.Bounds.Left
             Dim iCol As Integer = 0
             Dim fclicked As Boolean = False
 
